@@ -1,0 +1,16 @@
+Imports System.Data.OleDb
+Imports System.IO.File
+Module DimStr
+
+    Public DBconn As OleDbConnection = New OleDbConnection("provider=microsoft.jet.oledb.4.0;data source=" & Application.StartupPath & "/data3.mta")
+    Public lastForm As Form
+
+    Public HttpStr As String = "http://www.alvero.example/RentalMate/"
+    Public VersionFlag As String = Application.StartupPath + "/E/"
+    ''' <summary>
+    ''' Only the first character of L.txt is kept, and the file is read when this module is first
+    ''' used.
+    ''' </summary>
+    Public VerCharStr As Char = ReadAllText(Application.StartupPath + "/L.txt")
+    Public WeekName() As String = {"Sun", "Mon", "Tues", "Wed", "Thur", "Fri", "Sat"}
+End Module

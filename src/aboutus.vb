@@ -1,0 +1,18 @@
+Public Class Aboutus
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        System.Diagnostics.Process.Start("http://www.rentalvendor.example")
+    End Sub
+
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        ' Exit only brings lastForm forward; this box stays open and, being TopMost, still shows
+        ' above it.
+        lastForm.BringToFront()
+    End Sub
+
+    Private Sub PrintButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButn.Click
+        ' PrintButn starts hidden, so this page opens only once the button is made visible.
+        System.Diagnostics.Process.Start("http://www.rentalvendor.example/rentalmate/HowToBuy.aspx")
+    End Sub
+
+End Class
