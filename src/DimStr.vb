@@ -13,4 +13,11 @@ Module DimStr
     ''' </summary>
     Public VerCharStr As Char = ReadAllText(Application.StartupPath + "/L.txt")
     Public WeekName() As String = {"Sun", "Mon", "Tues", "Wed", "Thur", "Fri", "Sat"}
+
+    ''' <summary>
+    ''' The number of days in the month of the given date, for example 29 for "2/10/2028".
+    ''' </summary>
+    Function GetMonthDays(ByVal DateStr As String) As Integer
+        Return Date.DaysInMonth(CDate(DateStr).Year, CDate(DateStr).Month)
+    End Function
 End Module

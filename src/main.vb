@@ -704,7 +704,7 @@ Public Class main
         '------------------------------------------------------
         If UpNo = "" Then
             Dim Data As New DataSet
-            DBadapter = New OleDbDataAdapter("select * from history where DTenantNo=" & ComboList(ReceivedFromCombo.SelectedIndex) & "or DTenantNo=" & ComboList(PayToCombo.SelectedIndex), DBconn)
+            DBadapter = New OleDbDataAdapter("select * from history where DTenantNo=" & ComboList(ReceivedFromCombo.SelectedIndex) & " or DTenantNo=" & ComboList(PayToCombo.SelectedIndex), DBconn)
             DBadapter.Fill(Data, "CheckHistory")
             If Data.Tables("CheckHistory").Rows.Count < 3 Then
                 RealSave()

@@ -2,14 +2,14 @@ Option Explicit On
 
 Imports System.Drawing.Printing
 Imports System.Security.Permissions
-Public Class Landload
+Public Class Setting
 
     ''' <summary>
     ''' Text as loaded, restored when a save is refused.
     ''' </summary>
     Dim orgLand As String
 
-    Private Sub Landload_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Setting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         orgLand = TextBox1.Text
     End Sub
 
