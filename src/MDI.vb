@@ -87,8 +87,31 @@ Public Class MDI
 
         ' Runs after RefNo and ActCode get their language text, because the About screen copies
         ' both into its labels.
+        AddHandler Me.Controls.OfType(Of MdiClient)().First().Layout, AddressOf MdiClient_Layout
+        AddHandler Me.Controls.OfType(Of MdiClient)().First().ControlRemoved, AddressOf MdiClient_ControlRemoved
         ShowAllForms()
 
+    End Sub
+
+    Dim TopChild As Form
+
+    ''' <summary>
+    ''' On Windows a child screen that BringToFront puts on top is activated, and the screens clear
+    ''' or reload in their Activated handlers; Mono only reorders them. The client's layout follows
+    ''' each reorder, so a new top child gets its Activated event here.
+    ''' </summary>
+    Private Sub MdiClient_Layout(ByVal sender As Object, ByVal e As LayoutEventArgs)
+        If sender.Controls.Count > 0 AndAlso sender.Controls(0) IsNot TopChild Then
+            TopChild = sender.Controls(0)
+            GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(TopChild, {EventArgs.Empty})
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' On Windows the child under a closed one comes back on top; Mono then activates another.
+    ''' </summary>
+    Private Sub MdiClient_ControlRemoved(ByVal sender As Object, ByVal e As ControlEventArgs)
+        If sender.Controls.Count > 0 Then BeginInvoke(New MethodInvoker(AddressOf CType(sender.Controls(0), Form).BringToFront))
     End Sub
 
     ''' <summary>

@@ -15,6 +15,15 @@ Public Class printer
     Dim PrintTitle(9) As String
     Dim PrintNoticeFlag As Integer = 0
 
+    ''' <summary>
+    ''' Made an MDI child only in Load, Mono keeps the form's first, top-level window, and that
+    ''' window fails on the next mouse move once the form is disposed; so it joins MDI here.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        Me.MdiParent = MDI
+    End Sub
+
     Private Sub printer_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         main.CleanForm()
 

@@ -467,37 +467,37 @@ Partial Class tenants
         '
         Me.Grid3Column3.HeaderText = "Purpose"
         Me.Grid3Column3.Name = "Grid3Column3"
-        Me.Grid3Column3.Width = 100
+        Me.Grid3Column3.Width = 95
         '
         'Grid3Column4
         '
         Me.Grid3Column4.HeaderText = "Period from"
         Me.Grid3Column4.Name = "Grid3Column4"
-        Me.Grid3Column4.Width = 80
+        Me.Grid3Column4.Width = 75
         '
         'Grid3Column5
         '
         Me.Grid3Column5.HeaderText = "Period to"
         Me.Grid3Column5.Name = "Grid3Column5"
-        Me.Grid3Column5.Width = 80
+        Me.Grid3Column5.Width = 75
         '
         'Grid3Column6
         '
         Me.Grid3Column6.HeaderText = "Received (+)$"
         Me.Grid3Column6.Name = "Grid3Column6"
-        Me.Grid3Column6.Width = 70
+        Me.Grid3Column6.Width = 65
         '
         'Grid3Column7
         '
         Me.Grid3Column7.HeaderText = "Paid (-)$"
         Me.Grid3Column7.Name = "Grid3Column7"
-        Me.Grid3Column7.Width = 70
+        Me.Grid3Column7.Width = 60
         '
         'Grid3Column8
         '
         Me.Grid3Column8.HeaderText = "Notes"
         Me.Grid3Column8.Name = "Grid3Column8"
-        Me.Grid3Column8.Width = 150
+        Me.Grid3Column8.Width = 80
         '
         'Label15
         '

@@ -182,7 +182,6 @@ Public Class tenants
         If DataGridView3.CurrentRow Is Nothing Then Exit Sub
         lastForm = main
         main.BringToFront()
-        Application.DoEvents()
         main.UpNo = DataGridView3.CurrentRow.Cells(1).Value
         main.UpName = ComboBox1.Text
         main.FillUpforUp()
