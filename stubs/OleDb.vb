@@ -16,6 +16,11 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbConnection
         Friend ReadOnly Sqlite As SqliteConnection
 
+        Shared Sub New()
+            SqliteFunction.RegisterFunction(GetType(JetLeft))
+            SqliteFunction.RegisterFunction(GetType(JetDate))
+        End Sub
+
         ''' <summary>
         ''' Takes the Jet form "provider=...;data source=file". As with Jet, a missing file is an
         ''' error, not a new empty database.

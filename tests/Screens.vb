@@ -1,5 +1,6 @@
-Imports Mono.Data.Sqlite
+Imports System.IO
 Imports System.Threading
+Imports Mono.Data.Sqlite
 
 ''' <summary>
 ''' Runs the program's screens for the tests on one thread with a message loop, as the program
@@ -8,6 +9,9 @@ Imports System.Threading
 Module Screens
 
     Private Loop_ As Control
+    ''' <summary>
+    ''' The texts of the message boxes that Answering answered.
+    ''' </summary>
     Public Replies As New List(Of String)
 
     ''' <summary>
@@ -47,8 +51,7 @@ Module Screens
     End Sub
 
     ''' <summary>
-    ''' Runs Action while every message box or dialog that it opens is answered with Reply; the
-    ''' message box texts are kept in Replies.
+    ''' Runs Action while every message box or dialog that it opens is answered with Reply.
     ''' </summary>
     Sub Answering(ByVal Reply As DialogResult, ByVal Action As Action)
         Replies.Clear()
@@ -71,13 +74,78 @@ Module Screens
     End Sub
 
     ''' <summary>
-    ''' Empties the program's database and puts the screens back as they are after the start.
+    ''' Empties the program's database, and goes back to English and the receipt screen.
     ''' </summary>
     Sub NewData()
         Using Connection As New SqliteConnection("Data Source=" & Application.StartupPath & "/data3.mta")
             Connection.Open()
             Call New SqliteCommand("delete from History; delete from Detail", Connection).ExecuteNonQuery()
         End Using
-        VerCharStr = "E"
+        OnScreen(Sub()
+                     VerCharStr = "E"
+                     Screen.MDI.ToolStripButton1.PerformClick()
+                 End Sub)
     End Sub
+
+    ''' <summary>
+    ''' The addresses that the browser stand-in was handed since the last call.
+    ''' </summary>
+    Function BrowserAddresses() As String()
+        Dim Log As String = Environment.GetEnvironmentVariable("BROWSER_LOG")
+        For Wait As Integer = 1 To 50
+            If File.Exists(Log) Then Exit For
+            Thread.Sleep(100)
+        Next
+        Thread.Sleep(200)
+        Dim Addresses As String() = File.ReadAllLines(Log)
+        File.Delete(Log)
+        Return Addresses
+    End Function
+
+    ''' <summary>
+    ''' Adds a tenant as a user does: toolbar Tenants, Add tenant, the details, Save, Exit.
+    ''' </summary>
+    Sub AddTenant(ByVal Name As String, ByVal Rental As String, ByVal Base As Integer, ByVal Units As String, ByVal StartDate As Date, Optional ByVal Discontinued As Boolean = False)
+        With Screen
+            .MDI.ToolStripButton3.PerformClick()
+            .tenants.TabControl1.SelectedIndex = 0
+            .tenants.Button3.PerformClick()
+            .TenantsData.TenantName.Text = Name
+            .TenantsData.Telephone1.Text = "0400 000 001"
+            .TenantsData.Rental.Text = Rental
+            .TenantsData.WeekCombo.SelectedIndex = Base
+            .TenantsData.RentalDays.Text = Units
+            .TenantsData.StartDate.Value = StartDate
+            .TenantsData.Discontinue.Checked = Discontinued
+            Answering(DialogResult.OK, Sub() .TenantsData.Button2.PerformClick())
+            .TenantsData.Button9.PerformClick()
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Starts a new receipt on the receipt screen for a purpose and, where given, the tenant at
+    ''' that place of the tenant list.
+    ''' </summary>
+    Sub NewReceipt(ByVal Purpose As Integer, Optional ByVal Tenant As Integer = 0)
+        With Screen.main
+            Screen.MDI.ToolStripButton1.PerformClick()
+            .PurposeCombo.SelectedIndex = -1
+            .PurposeCombo.SelectedIndex = Purpose
+            If Purpose < 3 Then .ReceivedFromCombo.SelectedIndex = Tenant Else .PayToCombo.SelectedIndex = Tenant
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Saves the receipt on the receipt screen, not printing it.
+    ''' </summary>
+    Sub SaveReceipt()
+        Answering(DialogResult.No, Sub() Screen.main.Button2.PerformClick())
+    End Sub
+
+    ''' <summary>
+    ''' The rows of a grid of the tenants screen, as the texts of their cells.
+    ''' </summary>
+    Function Rows(ByVal Grid As DataGridView) As String()()
+        Return Grid.Rows.Cast(Of DataGridViewRow).Select(Function(Row) Row.Cells.Cast(Of DataGridViewCell).Select(Function(Cell) CStr(Cell.Value)).ToArray()).ToArray()
+    End Function
 End Module
