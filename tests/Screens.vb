@@ -143,6 +143,13 @@ Module Screens
     End Sub
 
     ''' <summary>
+    ''' The screen on top of MDI.
+    ''' </summary>
+    Function TopScreen() As Form
+        Return Screen.MDI.MdiChildren.OrderBy(Function(Child) Child.Parent.Controls.GetChildIndex(Child)).First()
+    End Function
+
+    ''' <summary>
     ''' The rows of a grid of the tenants screen, as the texts of their cells.
     ''' </summary>
     Function Rows(ByVal Grid As DataGridView) As String()()

@@ -11,7 +11,7 @@ Public Class StartTests
                          For Each Child As Form In {.Aboutus, .Advance, .TenantsData, .HowToUse, .Setting, .Maintain, .tenants, .main}
                              Assert.Same(.MDI, Child.MdiParent)
                          Next
-                         Assert.Same(.main, .MDI.MdiChildren.OrderBy(Function(F) F.Parent.Controls.GetChildIndex(F)).First())
+                         Assert.Same(.main, TopScreen())
                      End With
                  End Sub)
     End Sub
