@@ -120,7 +120,7 @@ Partial Class Setting
         Me.Label1.Location = New System.Drawing.Point(30, 225)
         Me.Label1.Name = "Label1"
         Me.Label1.TabIndex = 75
-        Me.Label1.Text = "The landlord name shows in the [Receive From] or [Pay To] field of the receipt."
+        Me.Label1.Text = "The landlord name shows on the receipt in [Receive From] or [Pay To]."
         '
         'Label2
         '
