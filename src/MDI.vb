@@ -85,10 +85,11 @@ Public Class MDI
         ' space before the bracket.
         Me.Text = Me.Text & "(" & RefNo & ")"
 
-        ' Runs after RefNo and ActCode get their language text, because the About screen copies
-        ' both into its labels.
         AddHandler Me.Controls.OfType(Of MdiClient)().First().Layout, AddressOf MdiClient_Layout
         AddHandler Me.Controls.OfType(Of MdiClient)().First().ControlRemoved, AddressOf MdiClient_ControlRemoved
+
+        ' Runs after RefNo and ActCode get their language text, because the About screen copies
+        ' both into its labels.
         ShowAllForms()
 
     End Sub

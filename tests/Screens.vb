@@ -37,7 +37,10 @@ Module Screens
             Thread.Start()
             Ready.WaitOne()
             Loop_.Invoke(Sub() Screen.MDI.Show())
-            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Loop_.Invoke(Sub() Application.ExitThread())
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                                Loop_.BeginInvoke(New MethodInvoker(AddressOf Application.ExitThread))
+                                                                Thread.Join(5000)
+                                                            End Sub
         End If
         Dim Failure As Exception = Nothing
         Loop_.Invoke(Sub()
