@@ -120,14 +120,16 @@ Public Class printer
                 TheSum = ""
             End If
             If CInt(NumberStrj(1)) > 0 Then
-                Select Case VerCharStr
-                    Case "T"
-                        TheSum += "元"
-                    Case "S"
-                        TheSum += "元"
-                    Case Else
-                        TheSum += " DOLLAR(s) AND "
-                End Select
+                If TheSum <> "" Then
+                    Select Case VerCharStr
+                        Case "T"
+                            TheSum += "元"
+                        Case "S"
+                            TheSum += "元"
+                        Case Else
+                            TheSum += " DOLLAR(s) AND "
+                    End Select
+                End If
                 Select Case VerCharStr
                     Case "T"
                         ' CInt then CStr drops a leading zero, so "05" cents reach the converter
@@ -155,6 +157,7 @@ Public Class printer
             End If
             Notes = DBdataset.Tables("HisData").Rows(0)("hnotes")
         Else
+            TheSum = ""
             Select Case VerCharStr
                 Case "T"
                     MsgBox("找不到此收據供列印。", MsgBoxStyle.Information, "訊息")
@@ -542,6 +545,9 @@ Public Class printer
         img2 = New Bitmap(Application.StartupPath + "/cut2.gif", True)
         e.Graphics.DrawImage(img2, 0, 500, 16, 18)
         e.Graphics.DrawImage(img1, 744, 500, 16, 18)
+        img1.Dispose()
+        img2.Dispose()
+        dashPen.Dispose()
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click

@@ -40,6 +40,7 @@ Public Class PrintTests
                      Screen.printer.RecNo = "0101202701"
                      Answering(DialogResult.OK, Sub() Screen.printer.Show())
                      Assert.Equal("Can not find the receipt to print.", Replies.Single())
+                     Screen.printer.Panel1.DrawToBitmap(New Bitmap(400, 250), New Rectangle(0, 0, 400, 250))
                      Screen.printer.Button9.PerformClick()
                  End Sub)
     End Sub
