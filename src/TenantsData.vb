@@ -115,7 +115,7 @@ Public Class TenantsData
 
         ' Bond held is the sum of HReceive over HPurpose=1 rows minus the sum of HPay over
         ' HPurpose=4 rows. Receipts of 500 and 200 with a refund of 300 give "400.00".
-        Dim BondPrice As Long = 0
+        Dim BondPrice As Double = 0
         If DBdataset.Tables("Bond").Rows.Count > 0 Then
             For i As Integer = 0 To DBdataset.Tables("Bond").Rows.Count - 1
                 BondPrice += DBdataset.Tables("Bond").Rows(i)("HReceive")
@@ -182,7 +182,7 @@ Public Class TenantsData
                         Case Else
                             Warning &= "The [Leave date] formating error."
                     End Select
-                    StartDate.Text = ""
+                    LeftDate.Text = ""
                 End Try
             End If
             ' Nothing is written while any validation message is pending.
@@ -331,13 +331,14 @@ Public Class TenantsData
                         lastForm.BringToFront()
                     End If
                 Catch ex As Exception
+                    DBconn.Close()
                     Select Case VerCharStr
                         Case "T"c
                             MsgBox("資料庫錯誤。", MsgBoxStyle.Exclamation, "訊息")
                         Case "S"c
                             MsgBox("资料库错误。", MsgBoxStyle.Exclamation, "信息")
                         Case Else
-                            MsgBox("Can not find this tenant, please try again!", MsgBoxStyle.Information, "Message")
+                            MsgBox("Database error.", MsgBoxStyle.Information, "Message")
                     End Select
                 End Try
 

@@ -591,14 +591,16 @@ Public Class main
                     CMD.ExecuteNonQuery()
                     DBconn.Close()
                 Catch ex As Exception
+                    DBconn.Close()
                     Select Case VerCharStr
                         Case "T"
                             MsgBox("資料庫錯誤。", MsgBoxStyle.Exclamation, "訊息")
                         Case "S"
                             MsgBox("资料库错误。", MsgBoxStyle.Exclamation, "信息")
                         Case Else
-                            MsgBox("Can not find this tenant, please try again!", MsgBoxStyle.Information, "Message")
+                            MsgBox("Database error.", MsgBoxStyle.Information, "Message")
                     End Select
+                    Exit Sub
                 End Try
             Case 1, 2 '按金 退还按金
                 Try
@@ -608,14 +610,16 @@ Public Class main
                     CMD.ExecuteNonQuery()
                     DBconn.Close()
                 Catch ex As Exception
+                    DBconn.Close()
                     Select Case VerCharStr
                         Case "T"
                             MsgBox("資料庫錯誤。", MsgBoxStyle.Exclamation, "訊息")
                         Case "S"
                             MsgBox("资料库错误。", MsgBoxStyle.Exclamation, "信息")
                         Case Else
-                            MsgBox("Can not find this tenant, please try again!", MsgBoxStyle.Information, "Message")
+                            MsgBox("Database error.", MsgBoxStyle.Information, "Message")
                     End Select
+                    Exit Sub
                 End Try
             Case 3 '偿还租金
                 Try
@@ -625,14 +629,16 @@ Public Class main
                     CMD.ExecuteNonQuery()
                     DBconn.Close()
                 Catch ex As Exception
+                    DBconn.Close()
                     Select Case VerCharStr
                         Case "T"
                             MsgBox("資料庫錯誤。", MsgBoxStyle.Exclamation, "訊息")
                         Case "S"
                             MsgBox("资料库错误。", MsgBoxStyle.Exclamation, "信息")
                         Case Else
-                            MsgBox("Can not find this tenant, please try again!", MsgBoxStyle.Information, "Message")
+                            MsgBox("Database error.", MsgBoxStyle.Information, "Message")
                     End Select
+                    Exit Sub
                 End Try
             Case Else '偿还按金 其它
                 Try
@@ -642,14 +648,16 @@ Public Class main
                     CMD.ExecuteNonQuery()
                     DBconn.Close()
                 Catch ex As Exception
+                    DBconn.Close()
                     Select Case VerCharStr
                         Case "T"
                             MsgBox("資料庫錯誤。", MsgBoxStyle.Exclamation, "訊息")
                         Case "S"
                             MsgBox("资料库错误。", MsgBoxStyle.Exclamation, "信息")
                         Case Else
-                            MsgBox("Can not find this tenant, please try again!", MsgBoxStyle.Information, "Message")
+                            MsgBox("Database error.", MsgBoxStyle.Information, "Message")
                     End Select
+                    Exit Sub
                 End Try
         End Select
         Dim TheASK As MsgBoxResult
@@ -766,13 +774,14 @@ Public Class main
             End If
             CleanForm()
         Catch ex As Exception
+            DBconn.Close()
             Select Case VerCharStr
                 Case "T"
                     MsgBox("資料庫錯誤。", MsgBoxStyle.Exclamation, "訊息")
                 Case "S"
                     MsgBox("资料库错误。", MsgBoxStyle.Exclamation, "信息")
                 Case Else
-                    MsgBox("Can not find this tenant, please try again!", MsgBoxStyle.Information, "Message")
+                    MsgBox("Database error.", MsgBoxStyle.Information, "Message")
             End Select
         End Try
         '------------------------------------------------------

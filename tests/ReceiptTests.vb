@@ -127,13 +127,17 @@ Public Class ReceiptTests
     End Sub
 
     <Fact>
-    Sub SaveIsRefusedWithoutTenantAndForTheFourthReceiptOfATenant()
+    Sub SaveIsRefusedWithoutTenantOnADatabaseErrorAndForTheFourthReceiptOfATenant()
         NewData()
         OnScreen(Sub()
                      NewReceipt(0)
                      SaveReceipt()
                      Assert.Equal("Please select a tenant from [Receive from] or [Pay to] list.", Replies.Single())
                      AddTenant("Di Fox", "100", 2, "7", #2/1/2027#)
+                     NewReceipt(2, 1)
+                     Screen.main.Amount.Text = "10"
+                     Refusing("History", AddressOf SaveReceipt)
+                     Assert.Equal("Database error.", Replies.Single())
                      For Receipt As Integer = 1 To 3
                          NewReceipt(2, 1)
                          Screen.main.Amount.Text = "10"

@@ -80,14 +80,31 @@ Module Screens
     ''' Empties the program's database, and goes back to English and the receipt screen.
     ''' </summary>
     Sub NewData()
-        Using Connection As New SqliteConnection("Data Source=" & Application.StartupPath & "/data3.mta")
-            Connection.Open()
-            Call New SqliteCommand("delete from History; delete from Detail", Connection).ExecuteNonQuery()
-        End Using
+        Database("delete from History; delete from Detail")
         OnScreen(Sub()
                      VerCharStr = "E"
                      Screen.MDI.ToolStripButton1.PerformClick()
                  End Sub)
+    End Sub
+
+    Sub Database(ByVal Sql As String)
+        Using Connection As New SqliteConnection("Data Source=" & Application.StartupPath & "/data3.mta")
+            Connection.Open()
+            Call New SqliteCommand(Sql, Connection).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Runs Action while the database refuses every new or changed row of Table, as it does when a
+    ''' constraint fails.
+    ''' </summary>
+    Sub Refusing(ByVal Table As String, ByVal Action As Action)
+        Database("create trigger RefuseNew before insert on " & Table & " begin select raise(abort, 'refused'); end; create trigger RefuseChange before update on " & Table & " begin select raise(abort, 'refused'); end")
+        Try
+            Action()
+        Finally
+            Database("drop trigger RefuseNew; drop trigger RefuseChange")
+        End Try
     End Sub
 
     ''' <summary>

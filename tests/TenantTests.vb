@@ -23,7 +23,7 @@ Public Class TenantTests
     End Sub
 
     <Fact>
-    Sub AddTenantRefusesWhatTheDetailsLackAndASecondCurrentTenant()
+    Sub AddTenantRefusesWhatTheDetailsLackASecondCurrentTenantAndADatabaseError()
         NewData()
         OnScreen(Sub()
                      AddTenant("Eve Park", "250", 0, "1", #4/5/2027#)
@@ -42,6 +42,10 @@ Public Class TenantTests
                          Next
                      End With
                      Assert.Equal(1, Screen.tenants.DataGridView1.Rows.Count)
+                     Refusing("Detail", Sub() AddTenant("Fay Wu", "100", 0, "1", #4/5/2027#, True))
+                     Assert.Equal("Database error.", Replies.Single())
+                     AddTenant("Fay Wu", "100", 0, "1", #4/5/2027#, True)
+                     Assert.Equal("Add new tenant successful.", Replies.Single())
                  End Sub)
     End Sub
 
@@ -52,7 +56,7 @@ Public Class TenantTests
                      AddTenant("Ivy Cole", "400", 0, "1", #5/3/2027#)
                      AddTenant("Jon Bell", "100", 0, "1", #1/4/2027#, True)
                      NewReceipt(1, 1)
-                     Screen.main.Amount.Text = "450"
+                     Screen.main.Amount.Text = "450.50"
                      SaveReceipt()
                      NewReceipt(0, 1)
                      SaveReceipt()
@@ -61,12 +65,14 @@ Public Class TenantTests
                          Screen.tenants.TabControl1.SelectedIndex = 0
                          Screen.tenants.Button5.PerformClick()
                          Assert.Equal("Ivy Cole", .TenantName.Text)
-                         Assert.Equal("450.00", .Bond.Text)
+                         Assert.Equal("450.50", .Bond.Text)
                          Assert.Equal(#5/9/2027#, CDate(.LastPaymentDate.Text))
                          Answering(DialogResult.OK, Sub() .Discontinue.Checked = True)
                          Assert.Equal("You can only add ONE current tenant and ONE discontinue tenant in [Trial Version].", Replies.Single())
                          Assert.False(.Discontinue.Checked)
                          .Telephone2.Text = "07 3000 0000"
+                         Refusing("Detail", Sub() Answering(DialogResult.OK, Sub() .Button2.PerformClick()))
+                         Assert.Equal("Database error.", Replies.Single())
                          Answering(DialogResult.OK, Sub() .Button2.PerformClick())
                          Assert.Equal("Update successful.", Replies.Single())
                      End With
@@ -130,6 +136,8 @@ Public Class TenantTests
                          Assert.Equal({Number, "Lou Dunn", "1000", "cash"}, {.ReceivedNo.Text, .ReceivedFromCombo.Text, .Amount.Text, .Notes.Text})
                          Assert.Equal(#6/20/2027#, .DateTimeto.Value.Date)
                          .Notes.Text = "cash, late"
+                         Refusing("History", AddressOf SaveReceipt)
+                         Assert.Equal("Database error.", Replies.Single())
                          SaveReceipt()
                      End With
                      Screen.MDI.ToolStripButton3.PerformClick()
