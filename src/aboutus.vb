@@ -5,8 +5,8 @@ Public Class Aboutus
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        ' Exit only brings lastForm forward; this box stays open and, being TopMost, still shows
-        ' above it.
+        ' Exit brings lastForm forward over this box: as an MDI child, TopMost does not keep the
+        ' box above the other screens.
         lastForm.BringToFront()
     End Sub
 
