@@ -19,7 +19,7 @@ Module UpperNumber
     ''' <summary>
     ''' A whole amount in words, without AND: "1234" gives "ONE THOUSAND TWO HUNDRED THIRTY FOUR".
     ''' </summary>
-    Function ChangAountToUpper1(ByVal AmountStr As String) As String
+    Function ChangeAmountToUpperE(ByVal AmountStr As String) As String
         Dim Amount As Long = CLng(AmountStr)
         Dim Words As String = ""
         Dim Group As Integer = 0
@@ -39,14 +39,14 @@ Module UpperNumber
     ''' <summary>
     ''' Traditional Chinese financial numerals: "1005" gives "壹仟零伍".
     ''' </summary>
-    Function ChangAountToUpperT(ByVal AmountStr As String) As String
+    Function ChangeAmountToUpperT(ByVal AmountStr As String) As String
         Return ChineseUpper(CLng(AmountStr), "零壹貳參肆伍陸柒捌玖拾佰仟萬億")
     End Function
 
     ''' <summary>
     ''' Simplified Chinese financial numerals: "1005" gives "壹仟零伍".
     ''' </summary>
-    Function ChangAountToUpperS(ByVal AmountStr As String) As String
+    Function ChangeAmountToUpperS(ByVal AmountStr As String) As String
         Return ChineseUpper(CLng(AmountStr), "零壹贰叁肆伍陆柒捌玖拾佰仟万亿")
     End Function
 

@@ -228,11 +228,11 @@ Public Class main
                             '-----------------------------------------------------------
                             Select Case VerCharStr
                                 Case "T"
-                                    TheSum.Text = ChangAountToUpperT(RecStrs(0)) & "元整"
+                                    TheSum.Text = ChangeAmountToUpperT(RecStrs(0)) & "元整"
                                 Case "S"
-                                    TheSum.Text = ChangAountToUpperS(RecStrs(0)) & "元整"
+                                    TheSum.Text = ChangeAmountToUpperS(RecStrs(0)) & "元整"
                                 Case Else
-                                    TheSum.Text = ChangAountToUpper1(RecStrs(0)) & " DOLLAR(s) ONLY"
+                                    TheSum.Text = ChangeAmountToUpperE(RecStrs(0)) & " DOLLAR(s) ONLY"
                             End Select
                             '-----------------------------------------------------------
                         Else
@@ -267,11 +267,11 @@ Public Class main
                             If CLng(RecStrs(0)) > 0 Then
                                 Select Case VerCharStr
                                     Case "T"
-                                        TheSum.Text = UpperNumber.ChangAountToUpperT(RecStrs(0))
+                                        TheSum.Text = UpperNumber.ChangeAmountToUpperT(RecStrs(0))
                                     Case "S"
-                                        TheSum.Text = UpperNumber.ChangAountToUpperS(RecStrs(0))
+                                        TheSum.Text = UpperNumber.ChangeAmountToUpperS(RecStrs(0))
                                     Case Else
-                                        TheSum.Text = UpperNumber.ChangAountToUpper1(RecStrs(0))
+                                        TheSum.Text = UpperNumber.ChangeAmountToUpperE(RecStrs(0))
                                 End Select
                             Else
                                 ' With zero dollars the words start with the cents alone, and the
@@ -295,9 +295,9 @@ Public Class main
                                 End If
                                 Select Case VerCharStr
                                     Case "T"
-                                        TheSum.Text &= UpperNumber.ChangAountToUpperT(CInt(RecStrs(1))) & "分整"
+                                        TheSum.Text &= UpperNumber.ChangeAmountToUpperT(CInt(RecStrs(1))) & "分整"
                                     Case "S"
-                                        TheSum.Text &= UpperNumber.ChangAountToUpperS(CInt(RecStrs(1))) & "分整"
+                                        TheSum.Text &= UpperNumber.ChangeAmountToUpperS(CInt(RecStrs(1))) & "分整"
                                     Case Else
                                         TheSum.Text &= UpperNumber.NumberToUpper(CInt(RecStrs(1))) & " CENT(s) ONLY"
                                 End Select

@@ -110,11 +110,11 @@ Public Class printer
             If CLng(NumberStrj(0)) > 0 Then
                 Select Case VerCharStr
                     Case "T"
-                        TheSum = ChangAountToUpperT(NumberStrj(0))
+                        TheSum = ChangeAmountToUpperT(NumberStrj(0))
                     Case "S"
-                        TheSum = ChangAountToUpperS(NumberStrj(0))
+                        TheSum = ChangeAmountToUpperS(NumberStrj(0))
                     Case Else
-                        TheSum = ChangAountToUpper1(NumberStrj(0))
+                        TheSum = ChangeAmountToUpperE(NumberStrj(0))
                 End Select
             Else
                 TheSum = ""
@@ -134,9 +134,9 @@ Public Class printer
                     Case "T"
                         ' CInt then CStr drops a leading zero, so "05" cents reach the converter
                         ' as "5".
-                        TheSum = TheSum & ChangAountToUpperT(CStr(CInt(NumberStrj(1)))) & "分整"
+                        TheSum = TheSum & ChangeAmountToUpperT(CStr(CInt(NumberStrj(1)))) & "分整"
                     Case "S"
-                        TheSum = TheSum & ChangAountToUpperS(CStr(CInt(NumberStrj(1)))) & "分整"
+                        TheSum = TheSum & ChangeAmountToUpperS(CStr(CInt(NumberStrj(1)))) & "分整"
                     Case Else
                         TheSum = TheSum & NumberToUpper(CInt(NumberStrj(1))) & " CENT(s) ONLY"
                 End Select
