@@ -29,11 +29,9 @@ Public Class main
     ''' Bond held for the tenant: bond received (HPurpose 1) minus bond returned (HPurpose 4).
     ''' </summary>
     Dim KeepBond As Double = 0
-    Dim origanBond As Double
-    Dim origanToDate As String
     '保存原先的数
-    Public OrgianAmount As String = "0.00"
-    Public orgianSum As String = ""
+    Public OriginalAmount As String = "0.00"
+    Public OriginalSum As String = ""
     '加载表单(清除所有字段)
     Private Sub main_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         CleanForm()
@@ -204,8 +202,8 @@ Public Class main
     Private Sub Amount_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Amount.GotFocus
         ' Snapshot that Amount_TextChanged and Amount_LostFocus restore when the input is
         ' rejected.
-        OrgianAmount = Amount.Text
-        orgianSum = TheSum.Text
+        OriginalAmount = Amount.Text
+        OriginalSum = TheSum.Text
     End Sub
 
     ''' <summary>
@@ -216,9 +214,7 @@ Public Class main
     ''' </summary>
     Private Sub Amount_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Amount.TextChanged
         If Amount.Text <> "" Then
-            Dim ChStr As String = Amount.Text.Replace(",", "")
-            Dim FromStr As String = ChStr
-            Dim RecStrs() As String = FromStr.Split(".")
+            Dim RecStrs() As String = Amount.Text.Replace(",", "").Split(".")
             Select Case RecStrs.Length
                 Case 1
                     If IsNumeric(RecStrs(0)) Then
@@ -240,8 +236,8 @@ Public Class main
                             TheSum.Text = ""
                         End If
                         '/为了简写(存储原值)
-                        OrgianAmount = Amount.Text
-                        orgianSum = TheSum.Text
+                        OriginalAmount = Amount.Text
+                        OriginalSum = TheSum.Text
                         '----------------------------------------------------
                     Else
                         Select Case VerCharStr
@@ -252,8 +248,8 @@ Public Class main
                             Case Else
                                 MsgBox("This amount must be numeric. Please try again.", MsgBoxStyle.Exclamation, "Message")
                         End Select
-                        Amount.Text = OrgianAmount
-                        TheSum.Text = orgianSum
+                        Amount.Text = OriginalAmount
+                        TheSum.Text = OriginalSum
                         Amount.Select()
                     End If
                 Case 2
@@ -313,8 +309,8 @@ Public Class main
                                     End Select
                                 End If
                             End If
-                            OrgianAmount = Amount.Text
-                            orgianSum = TheSum.Text
+                            OriginalAmount = Amount.Text
+                            OriginalSum = TheSum.Text
                             '----------------------------------------------------
                         Else
                             Select Case VerCharStr
@@ -325,8 +321,8 @@ Public Class main
                                 Case Else
                                     MsgBox("Amount incorrect. Please try again.", MsgBoxStyle.Exclamation, "Message")
                             End Select
-                            Amount.Text = OrgianAmount
-                            TheSum.Text = orgianSum
+                            Amount.Text = OriginalAmount
+                            TheSum.Text = OriginalSum
                             Amount.Select()
                         End If
                         '----------------------------------------------------
@@ -339,8 +335,8 @@ Public Class main
                             Case Else
                                 MsgBox("The [amount] field must be in numeric form. Please try again.", MsgBoxStyle.Exclamation, "Message")
                         End Select
-                        Amount.Text = OrgianAmount '使用来存储的原始数据恢复原始数据
-                        TheSum.Text = orgianSum
+                        Amount.Text = OriginalAmount '使用来存储的原始数据恢复原始数据
+                        TheSum.Text = OriginalSum
                         Amount.Select()
                     End If
                 Case Else
@@ -352,8 +348,8 @@ Public Class main
                         Case Else
                             MsgBox("The [amount] field contains more than one of decimal point(.) Please try again.", MsgBoxStyle.Exclamation, "Message")
                     End Select
-                    Amount.Text = OrgianAmount
-                    TheSum.Text = orgianSum
+                    Amount.Text = OriginalAmount
+                    TheSum.Text = OriginalSum
                     Amount.Select()
             End Select
         Else
@@ -361,8 +357,8 @@ Public Class main
             ' dollars and zero cents and leaves the words empty.
             Amount.Text = "0.00"
             TheSum.Text = ""
-            OrgianAmount = Amount.Text
-            orgianSum = TheSum.Text
+            OriginalAmount = Amount.Text
+            OriginalSum = TheSum.Text
         End If
     End Sub
 
@@ -372,8 +368,8 @@ Public Class main
             ' TextChanged, which rewrites the words.
             Amount.Text = Format(CDbl(Amount.Text), "######0.00")
         Catch ex As Exception
-            Amount.Text = OrgianAmount '使用来存储的原始数据恢复原始数据
-            TheSum.Text = orgianSum
+            Amount.Text = OriginalAmount '使用来存储的原始数据恢复原始数据
+            TheSum.Text = OriginalSum
             Amount.Select()
         End Try
     End Sub
@@ -418,8 +414,8 @@ Public Class main
         PayToCombo.Enabled = True
         ' Set before UpNo is cleared at the end. While a receipt is being edited, the
         ' DateTimePayment handler below therefore keeps its number.
-        ReceivedNo.Text = (GetRecNo(Format(Today, "ddMMyyyy"))) '点击Activate
-        DateTimePayment.Value = FormatDateTime(Today, 2)
+        ReceivedNo.Text = GetRecNo(Format(Today, "ddMMyyyy")) '点击Activate
+        DateTimePayment.Value = FormatDateTime(Today, DateFormat.ShortDate)
         LastPayDate.Text = ""
         '-----------------------
         Select Case PurposeCombo.SelectedIndex
@@ -429,20 +425,20 @@ Public Class main
             Case 0, 1, 2
                 '-----------------------
                 '将租客名单放入ReceivedFromCombo
-                PutinTanent(ReceivedFromCombo)
+                PutinTenant(ReceivedFromCombo)
                 '将业主放入PayToCombo
-                PutinLandload(PayToCombo)
+                PutinLandlord(PayToCombo)
                 '-----------------------
             Case 3, 4, 5
                 '-----------------------
                 '将业主放入ReceivedFromCombo
-                PutinLandload(ReceivedFromCombo)
+                PutinLandlord(ReceivedFromCombo)
                 '将租客名单放入PayToCombo
-                PutinTanent(PayToCombo)
+                PutinTenant(PayToCombo)
                 '-----------------------
         End Select
-        DateTimefrom.Value = FormatDateTime(Today, 2)
-        DateTimeto.Value = FormatDateTime(Today, 2)
+        DateTimefrom.Value = FormatDateTime(Today, DateFormat.ShortDate)
+        DateTimeto.Value = FormatDateTime(Today, DateFormat.ShortDate)
         Amount.Text = "0.00"
         TheSum.Text = ""
         Notes.Text = ""
@@ -485,14 +481,12 @@ Public Class main
                 Case 4, 5
                     PayToCombo.SelectedItem = UpName
             End Select
-            origanToDate = DateTimeto.Text
             '-----------------------
             If Data.Tables("DataForUp").Rows(0).Item("hreceive") <> 0 Then
                 Amount.Text = Data.Tables("DataForUp").Rows(0).Item("hreceive").ToString
             Else
                 Amount.Text = Data.Tables("DataForUp").Rows(0).Item("hpay").ToString
             End If
-            origanBond = CDbl(Amount.Text)
             '-----------------------
             Notes.Text = Data.Tables("DataForUp").Rows(0).Item("hnotes").ToString
         Else
@@ -510,7 +504,7 @@ Public Class main
     End Sub
 
     '将业主放入ReceivedFromCombo/PayToCombo
-    Sub PutinLandload(ByVal Comboname As ComboBox)
+    Sub PutinLandlord(ByVal Comboname As ComboBox)
         ' The landlord is the only entry, so index 0 is a real choice here and ComboList(0) stays
         ' 0.
         Comboname.Items.Clear()
@@ -519,7 +513,7 @@ Public Class main
     End Sub
 
     '将租客名单放入PayToCombo
-    Sub PutinTanent(ByVal Comboname As ComboBox)
+    Sub PutinTenant(ByVal Comboname As ComboBox)
         Dim TenantData As New DataSet
         Dim DBadapter As OleDbDataAdapter
         ' Only tenants not marked discontinued can start a new receipt.
@@ -577,16 +571,16 @@ Public Class main
     '真正的Save
     Private Sub RealSave()
         Dim CMD As OleDbCommand
-        Dim DyChStr As String = Notes.Text.Replace("'", "''")
-        Dim Amnt As Double = 0
-        Dim Bd As Double = 0
+        Dim NotesStr As String = Notes.Text.Replace("'", "''")
+        Dim ReceiveAmount As Double = 0
+        Dim PayAmount As Double = 0
         ' Money received (0–2) goes into the received column with paid 0. Money paid (3–5) goes
         ' the other way.
         Select Case PurposeCombo.SelectedIndex
             Case 0 '物业租金
                 Try
-                    Amnt = CDbl(Amount.Text)
-                    CMD = New OleDbCommand("insert into History values ('" & ReceivedNo.Text & "'," & ComboList(ReceivedFromCombo.SelectedIndex) & ",'" & DateTimePayment.Value & "', '" & DateTimefrom.Value & "', '" & DateTimeto.Value & "'," & Amnt & "," & Bd & ",'" & PurposeCombo.SelectedIndex & "','" & DyChStr & "')", DBconn)
+                    ReceiveAmount = CDbl(Amount.Text)
+                    CMD = New OleDbCommand("insert into History values ('" & ReceivedNo.Text & "'," & ComboList(ReceivedFromCombo.SelectedIndex) & ",'" & DateTimePayment.Value & "', '" & DateTimefrom.Value & "', '" & DateTimeto.Value & "'," & ReceiveAmount & "," & PayAmount & ",'" & PurposeCombo.SelectedIndex & "','" & NotesStr & "')", DBconn)
                     DBconn.Open()
                     CMD.ExecuteNonQuery()
                     DBconn.Close()
@@ -604,8 +598,8 @@ Public Class main
                 End Try
             Case 1, 2 '按金 退还按金
                 Try
-                    Amnt = CDbl(Amount.Text)
-                    CMD = New OleDbCommand("insert into History values ('" & ReceivedNo.Text & "'," & ComboList(ReceivedFromCombo.SelectedIndex) & ",'" & DateTimePayment.Value & "','" & DateTimefrom.Value & "','" & DateTimeto.Value & "'," & Amnt & "," & Bd & ",'" & PurposeCombo.SelectedIndex & "','" & DyChStr & "')", DBconn)
+                    ReceiveAmount = CDbl(Amount.Text)
+                    CMD = New OleDbCommand("insert into History values ('" & ReceivedNo.Text & "'," & ComboList(ReceivedFromCombo.SelectedIndex) & ",'" & DateTimePayment.Value & "','" & DateTimefrom.Value & "','" & DateTimeto.Value & "'," & ReceiveAmount & "," & PayAmount & ",'" & PurposeCombo.SelectedIndex & "','" & NotesStr & "')", DBconn)
                     DBconn.Open()
                     CMD.ExecuteNonQuery()
                     DBconn.Close()
@@ -623,8 +617,8 @@ Public Class main
                 End Try
             Case 3 '偿还租金
                 Try
-                    Bd = CDbl(Amount.Text)
-                    CMD = New OleDbCommand("insert into History values ('" & ReceivedNo.Text & "'," & ComboList(PayToCombo.SelectedIndex) & ",'" & DateTimePayment.Value & "','" & DateTimefrom.Value & "','" & DateTimeto.Value & "'," & Amnt & "," & Bd & ",'" & PurposeCombo.SelectedIndex & "','" & DyChStr & "')", DBconn)
+                    PayAmount = CDbl(Amount.Text)
+                    CMD = New OleDbCommand("insert into History values ('" & ReceivedNo.Text & "'," & ComboList(PayToCombo.SelectedIndex) & ",'" & DateTimePayment.Value & "','" & DateTimefrom.Value & "','" & DateTimeto.Value & "'," & ReceiveAmount & "," & PayAmount & ",'" & PurposeCombo.SelectedIndex & "','" & NotesStr & "')", DBconn)
                     DBconn.Open()
                     CMD.ExecuteNonQuery()
                     DBconn.Close()
@@ -642,8 +636,8 @@ Public Class main
                 End Try
             Case Else '偿还按金 其它
                 Try
-                    Bd = CDbl(Amount.Text)
-                    CMD = New OleDbCommand("insert into History values ('" & ReceivedNo.Text & "'," & ComboList(PayToCombo.SelectedIndex) & ",'" & DateTimePayment.Value & "','" & DateTimefrom.Value & "','" & DateTimeto.Value & "'," & Amnt & "," & Bd & ",'" & PurposeCombo.SelectedIndex & "','" & DyChStr & "')", DBconn)
+                    PayAmount = CDbl(Amount.Text)
+                    CMD = New OleDbCommand("insert into History values ('" & ReceivedNo.Text & "'," & ComboList(PayToCombo.SelectedIndex) & ",'" & DateTimePayment.Value & "','" & DateTimefrom.Value & "','" & DateTimeto.Value & "'," & ReceiveAmount & "," & PayAmount & ",'" & PurposeCombo.SelectedIndex & "','" & NotesStr & "')", DBconn)
                     DBconn.Open()
                     CMD.ExecuteNonQuery()
                     DBconn.Close()
@@ -680,7 +674,7 @@ Public Class main
 
     '真正的Save
     Sub Savemain()
-        Dim DyChStr As String = Notes.Text.Replace("'", "''")
+        Dim NotesStr As String = Notes.Text.Replace("'", "''")
         ' Index 0 in both combos means no tenant is chosen. For each purpose the landlord entry is
         ' at index 0 of the other combo.
         If ReceivedFromCombo.SelectedIndex = 0 And PayToCombo.SelectedIndex = 0 Then
@@ -707,8 +701,8 @@ Public Class main
         End If
         '------------------------------------------------------
         Dim Cmd As OleDbCommand
-        Dim Bd As Double = 0
-        Dim Amnt As Double = 0
+        Dim PayAmount As Double = 0
+        Dim ReceiveAmount As Double = 0
         '------------------------------------------------------
         If UpNo = "" Then
             Dim Data As New DataSet
@@ -731,31 +725,30 @@ Public Class main
             Exit Sub
         End If
         '------------------------------------------------------
-        Dim Data2 As New DataSet
         Dim Datefrom As Date
         Dim Dateto As Date
         Select Case PurposeCombo.SelectedIndex
             Case 0 '租金
-                Amnt = CDbl(Amount.Text)
+                ReceiveAmount = CDbl(Amount.Text)
                 Datefrom = DateTimefrom.Value
                 Dateto = DateTimeto.Value
             ' Bond and other purposes have no period, so the payment date is stored as both from
             ' and to.
             Case 1, 2 '按金 退还按金
-                Amnt = CDbl(Amount.Text)
+                ReceiveAmount = CDbl(Amount.Text)
                 Datefrom = DateTimePayment.Value
                 Dateto = DateTimePayment.Value
             Case 3 '偿还租金
-                Bd = CDbl(Amount.Text)
+                PayAmount = CDbl(Amount.Text)
                 Datefrom = DateTimefrom.Value
                 Dateto = DateTimeto.Value
             Case Else '偿还按金 其它
-                Bd = CDbl(Amount.Text)
+                PayAmount = CDbl(Amount.Text)
                 Datefrom = DateTimePayment.Value
                 Dateto = DateTimePayment.Value
         End Select
         Try
-            Cmd = New OleDbCommand("update History set Hpaymentdate='" & DateTimePayment.Value & "', hfromdate='" & Datefrom & "',htodate='" & Dateto & "',hreceive=" & Amnt & ",hpay=" & Bd & ",hnotes='" & DyChStr & "' where hreceivedno='" & ReceivedNo.Text.Replace("'", "''") & "'", DBconn)
+            Cmd = New OleDbCommand("update History set Hpaymentdate='" & DateTimePayment.Value & "', hfromdate='" & Datefrom & "',htodate='" & Dateto & "',hreceive=" & ReceiveAmount & ",hpay=" & PayAmount & ",hnotes='" & NotesStr & "' where hreceivedno='" & ReceivedNo.Text.Replace("'", "''") & "'", DBconn)
             DBconn.Open()
             Cmd.ExecuteNonQuery()
             DBconn.Close()
@@ -821,9 +814,9 @@ Public Class main
         ' its number.
         If UpNo = "" Then
             If DateTimePayment.Text <> "" Then
-                ReceivedNo.Text = (GetRecNo(Format(DateTimePayment.Value, "ddMMyyyy")))
+                ReceivedNo.Text = GetRecNo(Format(DateTimePayment.Value, "ddMMyyyy"))
             Else
-                ReceivedNo.Text = (GetRecNo(Format(Today, "ddMMyyyy")))
+                ReceivedNo.Text = GetRecNo(Format(Today, "ddMMyyyy"))
             End If
         End If
     End Sub
