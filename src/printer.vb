@@ -2,18 +2,16 @@ Imports System.Drawing.Printing
 
 
 Public Class printer
-    Dim printDoc As PrintDocument   '列印文件
     Public RecNo As String  'R110009 record no.
     Dim DBdataset As New DataSet   '資料集
     Dim drawFont As Font
-    Dim image1 As Bitmap
 
     'for printing
     Dim PrintSum(3), PrintNotice() As String
     Dim DateStr, ReceivFrom, Payto, BeingFor, Period, TheSum, Notes As String
-    Dim NumberStrj, NumberStr, LabelName As String
+    Dim NumberStr, LabelName As String
     Dim PrintTitle(9) As String
-    Dim PrintNoticeFlag As Integer = 0
+    Dim PrintNoticeIndex As Integer = 0
 
     ''' <summary>
     ''' Made an MDI child only in Load, Mono keeps the form's first, top-level window, and that
@@ -100,26 +98,26 @@ Public Class printer
             Else
                 NumberStr = Format(DBdataset.Tables("HisData").Rows(0)("hpay"), "######0.00")
             End If
-            Dim NumberStrj As String()
+            Dim NumberParts As String()
             ' The format always yields one or more integer digits and exactly two decimals. For
             ' example, 1234.5 becomes "1234.50", which splits into "1234" and "50".
-            NumberStrj = NumberStr.Split(".")
+            NumberParts = NumberStr.Split(".")
 
             ' A zero dollar part leaves the words empty, so sums under one dollar are written with
             ' cents only.
-            If CLng(NumberStrj(0)) > 0 Then
+            If CLng(NumberParts(0)) > 0 Then
                 Select Case VerCharStr
                     Case "T"
-                        TheSum = ChangeAmountToUpperT(NumberStrj(0))
+                        TheSum = ChangeAmountToUpperT(NumberParts(0))
                     Case "S"
-                        TheSum = ChangeAmountToUpperS(NumberStrj(0))
+                        TheSum = ChangeAmountToUpperS(NumberParts(0))
                     Case Else
-                        TheSum = ChangeAmountToUpperE(NumberStrj(0))
+                        TheSum = ChangeAmountToUpperE(NumberParts(0))
                 End Select
             Else
                 TheSum = ""
             End If
-            If CInt(NumberStrj(1)) > 0 Then
+            If CInt(NumberParts(1)) > 0 Then
                 If TheSum <> "" Then
                     Select Case VerCharStr
                         Case "T"
@@ -134,11 +132,11 @@ Public Class printer
                     Case "T"
                         ' CInt then CStr drops a leading zero, so "05" cents reach the converter
                         ' as "5".
-                        TheSum = TheSum & ChangeAmountToUpperT(CStr(CInt(NumberStrj(1)))) & "分整"
+                        TheSum = TheSum & ChangeAmountToUpperT(CStr(CInt(NumberParts(1)))) & "分整"
                     Case "S"
-                        TheSum = TheSum & ChangeAmountToUpperS(CStr(CInt(NumberStrj(1)))) & "分整"
+                        TheSum = TheSum & ChangeAmountToUpperS(CStr(CInt(NumberParts(1)))) & "分整"
                     Case Else
-                        TheSum = TheSum & NumberToUpper(CInt(NumberStrj(1))) & " CENT(s) ONLY"
+                        TheSum = TheSum & NumberToUpper(CInt(NumberParts(1))) & " CENT(s) ONLY"
                 End Select
             Else
                 ' When both dollars and cents are zero, TheSum stays empty and no "only" suffix is
@@ -256,47 +254,37 @@ Public Class printer
 
         Select Case VerCharStr
             Case "S", "T"
-                Dim Titled(3) As String
-                Titled(0) = ""
-                Titled(1) = ""
-                Titled(2) = ""
-                Titled(3) = ""
-
-                Dim aUrl As String = TheSum
-
                 ' Chinese text wraps every 20 characters into the four PrintSum slots. For a
                 ' 45-character sum, endlen = 44 \ 20 = 2, giving lines of 20, 20 and 5. An empty
                 ' sum gives endlen = -1 \ 20 = 0 and one empty line.
-                endlen = (aUrl.Length - 1) \ 20
+                endlen = (TheSum.Length - 1) \ 20
                 For i = 0 To endlen
-                    tlen = aUrl.Length - (i * 20)
+                    tlen = TheSum.Length - (i * 20)
                     If tlen > 20 Then tlen = 20
-                    PrintSum(i) = aUrl.Substring(i * 20, tlen)
+                    PrintSum(i) = TheSum.Substring(i * 20, tlen)
                 Next i
             Case Else
-                Dim aUrl As String = TheSum
-                Dim titles As String() = aUrl.Split(" ")
+                Dim Words As String() = TheSum.Split(" ")
                 Dim kLen As Integer
                 ' A fresh array each paint, so repeated paints do not keep appending words to the
                 ' previous text.
                 PrintSum = New String(3) {}
-                For i = 0 To titles.Length - 1
-                    titles(i) += " "
-                    kLen += titles(i).Length
+                For i = 0 To Words.Length - 1
+                    Words(i) += " "
+                    kLen += Words(i).Length
 
                     Select Case kLen
                         Case Is <= 40
-                            PrintSum(0) += titles(i)
+                            PrintSum(0) += Words(i)
                         Case Is <= 80
-                            PrintSum(1) += titles(i)
+                            PrintSum(1) += Words(i)
                         Case Is <= 120
-                            PrintSum(2) += titles(i)
+                            PrintSum(2) += Words(i)
                         Case Else
-                            PrintSum(3) += titles(i)
+                            PrintSum(3) += Words(i)
                     End Select
 
                 Next
-                titles = Nothing
 
         End Select
 
@@ -309,14 +297,6 @@ Public Class printer
         If (Notes) <> "" Then
             Select Case VerCharStr
                 Case "S", "T"
-                    Dim Titled(3) As String
-                    Titled(0) = ""
-                    Titled(1) = ""
-                    Titled(2) = ""
-                    Titled(3) = ""
-
-                    Dim aUrl As String = Notes
-
                     ' Chinese notes wrap every 20 characters, the same way as the sum, and
                     ' PrintNotice is resized to fit all the lines. Only the first four are drawn.
                     endlen = (Notes.Length - 1) \ 20
@@ -329,18 +309,17 @@ Public Class printer
                 Case Else
 
 
-                    Dim aUrl As String = Notes
                     ' English notes keep the user's line breaks. Each carriage-return-separated
                     ' line starts a new PrintNotice entry, and FindingNotesDetail wraps it
                     ' further.
-                    Dim titles As String() = aUrl.Split(Chr(13))
+                    Dim Lines As String() = Notes.Split(Chr(13))
 
                     ' Starts at -1 because FindingNotesDetail increments before writing, so the
                     ' first note line lands in index 0.
-                    PrintNoticeFlag = -1
+                    PrintNoticeIndex = -1
                     ReDim PrintNotice(0)
-                    For i = 0 To titles.Length - 1
-                        FindingNotesDetail(titles(i).Split(" "))
+                    For i = 0 To Lines.Length - 1
+                        FindingNotesDetail(Lines(i).Split(" "))
                     Next
 
             End Select
@@ -366,34 +345,28 @@ Public Class printer
     ''' entry.
     ''' </summary>
     Private Sub FindingNotesDetail(ByVal NotesStr() As String)
-        PrintNoticeFlag += 1
-        ReDim Preserve PrintNotice(PrintNoticeFlag)
+        PrintNoticeIndex += 1
+        ReDim Preserve PrintNotice(PrintNoticeIndex)
 
         For j As Integer = 0 To NotesStr.Length - 1
 
-            If PrintNotice(PrintNoticeFlag) Is Nothing Then PrintNotice(PrintNoticeFlag) = ""
-            If (PrintNotice(PrintNoticeFlag).Length + NotesStr(j).Length) <= 60 Then
-                PrintNotice(PrintNoticeFlag) += NotesStr(j) + " "
+            If PrintNotice(PrintNoticeIndex) Is Nothing Then PrintNotice(PrintNoticeIndex) = ""
+            If (PrintNotice(PrintNoticeIndex).Length + NotesStr(j).Length) <= 60 Then
+                PrintNotice(PrintNoticeIndex) += NotesStr(j) + " "
             Else
-                PrintNoticeFlag += 1
-                ReDim Preserve PrintNotice(PrintNoticeFlag)
-                PrintNotice(PrintNoticeFlag) += NotesStr(j) + " "
+                PrintNoticeIndex += 1
+                ReDim Preserve PrintNotice(PrintNoticeIndex)
+                PrintNotice(PrintNoticeIndex) += NotesStr(j) + " "
             End If
 
         Next
     End Sub
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        lastForm.BringToFront()
-    End Sub
-
     Private Sub PrintButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButn.Click
-        Dim oDailogResult As DialogResult
         ' PrintDialog1 is bound to PrintDocument1, so the printer chosen here is the one that
         ' Print uses.
-        oDailogResult = PrintDialog1.ShowDialog()
-        If oDailogResult = DialogResult.OK Then
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then
             Try
                 PrintDocument1.Print()
 
