@@ -4,56 +4,56 @@ Public Class Advance
 
     Private Sub PrintButn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintButn.Click
         Dim cdset As New DataSet
-        Dim IncomeMoney, OutgoMoneyWrite, OutgoMoneyOwner As Double
+        Dim RentalMoney, BondMoney, OthersMoney As Double
         ' The whole History table is loaded and filtered here in code.
         Dim cda As OleDbDataAdapter = New OleDbDataAdapter("select * from History", DBconn)
         Dim i As Integer
-        Dim TempToDate, TempFormDate As Date
+        Dim StartDay, EndDay As Date
 
-        IncomeMoney = 0
-        OutgoMoneyWrite = 0
-        OutgoMoneyOwner = 0
+        RentalMoney = 0
+        BondMoney = 0
+        OthersMoney = 0
 
         cda.Fill(cdset, "AllHistory")
         ' With no history rows, the totals keep whatever they last showed.
         If cdset.Tables("AllHistory").Rows.Count > 0 Then
 
             For i = 0 To cdset.Tables("AllHistory").Rows.Count - 1
-                ' Ordering the bounds lets either picker hold the earlier date; TempToDate becomes
+                ' Ordering the bounds lets either picker hold the earlier date; StartDay becomes
                 ' the lower bound.
                 If DateTimefrom.Value.Date > DateTimeto.Value.Date Then
-                    TempToDate = DateTimeto.Value.Date
-                    TempFormDate = DateTimefrom.Value.Date
+                    StartDay = DateTimeto.Value.Date
+                    EndDay = DateTimefrom.Value.Date
                 Else
-                    TempToDate = DateTimefrom.Value.Date
-                    TempFormDate = DateTimeto.Value.Date
+                    StartDay = DateTimefrom.Value.Date
+                    EndDay = DateTimeto.Value.Date
                 End If
 
                 ' Both bounds are inclusive and fall at midnight of their day.
-                If (cdset.Tables("AllHistory").Rows(i).Item("HPaymentDate") >= TempToDate) And (cdset.Tables("AllHistory").Rows(i).Item("HPaymentDate") <= TempFormDate) Then
+                If (cdset.Tables("AllHistory").Rows(i).Item("HPaymentDate") >= StartDay) And (cdset.Tables("AllHistory").Rows(i).Item("HPaymentDate") <= EndDay) Then
                     ' Purposes 0-2 add HReceive and 3-5 subtract HPay from the matching total;
                     ' other codes are skipped. For example, 500 under 0 and 120 under 3 give
                     ' income 380.
                     Select Case cdset.Tables("AllHistory").Rows(i).Item("HPurpose")
                         Case 0
-                            IncomeMoney = IncomeMoney + cdset.Tables("AllHistory").Rows(i).Item("HReceive")
+                            RentalMoney = RentalMoney + cdset.Tables("AllHistory").Rows(i).Item("HReceive")
                         Case 1
-                            OutgoMoneyWrite = OutgoMoneyWrite + cdset.Tables("AllHistory").Rows(i).Item("HReceive")
+                            BondMoney = BondMoney + cdset.Tables("AllHistory").Rows(i).Item("HReceive")
                         Case 2
-                            OutgoMoneyOwner = OutgoMoneyOwner + cdset.Tables("AllHistory").Rows(i).Item("HReceive")
+                            OthersMoney = OthersMoney + cdset.Tables("AllHistory").Rows(i).Item("HReceive")
                         Case 3
-                            IncomeMoney = IncomeMoney - cdset.Tables("AllHistory").Rows(i).Item("HPay")
+                            RentalMoney = RentalMoney - cdset.Tables("AllHistory").Rows(i).Item("HPay")
                         Case 4
-                            OutgoMoneyWrite = OutgoMoneyWrite - cdset.Tables("AllHistory").Rows(i).Item("HPay")
+                            BondMoney = BondMoney - cdset.Tables("AllHistory").Rows(i).Item("HPay")
                         Case 5
-                            OutgoMoneyOwner = OutgoMoneyOwner - cdset.Tables("AllHistory").Rows(i).Item("HPay")
+                            OthersMoney = OthersMoney - cdset.Tables("AllHistory").Rows(i).Item("HPay")
                     End Select
                 End If
             Next
 
-            Total.Text = Format(IncomeMoney, "######0.00")
-            TextBox1.Text = Format(OutgoMoneyWrite, "######0.00")
-            TextBox2.Text = Format(OutgoMoneyOwner, "######0.00")
+            Total.Text = Format(RentalMoney, "######0.00")
+            TextBox1.Text = Format(BondMoney, "######0.00")
+            TextBox2.Text = Format(OthersMoney, "######0.00")
         End If
     End Sub
 
