@@ -8,7 +8,7 @@ Public Class TenantsData
 
     Private DBadapter As OleDbDataAdapter
     Private DBdataset As New DataSet
-    Private Chosei As Long
+    Private ChosenRow As Long
     ''' <summary>
     ''' Tenant number of the record being edited, or "" for a new tenant. It must convert with CLng,
     ''' or loading and saving throw.
@@ -313,7 +313,7 @@ Public Class TenantsData
                         DBcommand.Parameters.Add("@DDiscontinue", OleDbType.Boolean).Value = Discontinue.Checked
                         ' The key comes from the "detail" table loaded in Activated, so an update
                         ' depends on that load having found the tenant.
-                        DBcommand.Parameters.AddWithValue("@DTenantNo", DBdataset.Tables("detail").Rows(Chosei)("DTenantNo"))
+                        DBcommand.Parameters.AddWithValue("@DTenantNo", DBdataset.Tables("detail").Rows(ChosenRow)("DTenantNo"))
 
                         DBconn.Open()
                         DBcommand.ExecuteNonQuery()
@@ -390,7 +390,7 @@ Public Class TenantsData
         If Rental.Text = "" Then
             Rental.Text = "0.00"
         Else
-            Dim RentalStr As String() = Rental.Text.ToString.Split("."c)
+            Dim RentalStr As String() = Rental.Text.Split("."c)
             Select Case RentalStr.Length
                 Case 1
                     If IsNumeric(RentalStr(0)) Then
