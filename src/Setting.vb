@@ -1,7 +1,5 @@
 Option Explicit On
 
-Imports System.Drawing.Printing
-Imports System.Security.Permissions
 Public Class Setting
 
     ''' <summary>
