@@ -6,7 +6,7 @@ Module DimStr
     Public lastForm As Form
 
     Public HttpStr As String = "http://www.alvero.example/RentalMate/"
-    Public VersionFlag As String = Application.StartupPath + "/E/"
+    Public VersionPath As String = Application.StartupPath + "/E/"
     ''' <summary>
     ''' Only the first character of L.txt is kept, and the file is read when this module is first
     ''' used.

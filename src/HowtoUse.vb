@@ -10,7 +10,7 @@ Public Class HowToUse
     Private Sub HowToUse_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim DataAdapter As OleDb.OleDbDataAdapter
         Dim Connection As New OleDb.OleDbConnection("provider=microsoft.jet.oledb.4.0;data source=" & _
-            VersionFlag & "help2.mta")
+            VersionPath & "help2.mta")
         Dim i As Integer
 
         DataAdapter = New System.Data.OleDb.OleDbDataAdapter("select * from Expression order by title", Connection)

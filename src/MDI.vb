@@ -122,9 +122,9 @@ Public Class MDI
     Private Sub ShowAllForms()
 
         With Aboutus
-            ' Each background is loaded from a file named by VersionFlag plus the image name. A
+            ' Each background is loaded from a file named by VersionPath plus the image name. A
             ' missing file makes the Bitmap constructor throw, and the load stops there.
-            .BackgroundImage = New Bitmap(VersionFlag & "AppBackSmallAboutus.jpg")
+            .BackgroundImage = New Bitmap(VersionPath & "AppBackSmallAboutus.jpg")
             .Version.Text = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build & "." & My.Application.Info.Version.Revision
             .Label6.Text = RefNo
             .Label5.Text = ActCode
@@ -146,7 +146,7 @@ Public Class MDI
         End With
 
         With Advance
-            .BackgroundImage = New Bitmap(VersionFlag & "AppBackSmallReport.gif")
+            .BackgroundImage = New Bitmap(VersionPath & "AppBackSmallReport.gif")
             Select Case VerCharStr
                 Case "T"
                     .PrintButn.Text = "開始統計"
@@ -160,7 +160,7 @@ Public Class MDI
         End With
 
         With TenantsData
-            .BackgroundImage = New Bitmap(VersionFlag & "AppBackSmallTenant.gif")
+            .BackgroundImage = New Bitmap(VersionPath & "AppBackSmallTenant.gif")
             Select Case VerCharStr
                 Case "T"
                     .Discontinue.Text = "已終止"
@@ -214,8 +214,8 @@ Public Class MDI
         End With
 
         With HowToUse
-            .BackgroundImage = New Bitmap(VersionFlag & "AppEmpty.jpg")
-            .PictureBox1.Image = New Bitmap(VersionFlag & "BannerWordHTU.jpg")
+            .BackgroundImage = New Bitmap(VersionPath & "AppEmpty.jpg")
+            .PictureBox1.Image = New Bitmap(VersionPath & "BannerWordHTU.jpg")
             Select Case VerCharStr
                 Case "T"
                     .Label4.Text = "試用版"
@@ -279,7 +279,7 @@ Public Class MDI
         End With
 
         With Maintain
-            .BackgroundImage = New Bitmap(VersionFlag & "AppMaintain.jpg")
+            .BackgroundImage = New Bitmap(VersionPath & "AppMaintain.jpg")
             Select Case VerCharStr
                 Case "T"
                     .Label5.Text = "試用版"
@@ -298,8 +298,8 @@ Public Class MDI
         End With
 
         With tenants
-            .BackgroundImage = New Bitmap(VersionFlag & "AppEmpty.jpg")
-            .PictureBox1.Image = New Bitmap(VersionFlag & "BannerWordTN.jpg")
+            .BackgroundImage = New Bitmap(VersionPath & "AppEmpty.jpg")
+            .PictureBox1.Image = New Bitmap(VersionPath & "BannerWordTN.jpg")
             Select Case VerCharStr
                 Case "T"
                     .Label5.Text = "試用版"
@@ -404,7 +404,7 @@ Public Class MDI
         End With
 
         With main
-            .BackgroundImage = New Bitmap(VersionFlag & "AppReceipt.jpg")
+            .BackgroundImage = New Bitmap(VersionPath & "AppReceipt.jpg")
             Select Case VerCharStr
                 Case "T"
                     .Label1.Text = "試用版"

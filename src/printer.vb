@@ -30,8 +30,8 @@ Public Class printer
     Private Sub printer_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         With Me
-            .BackgroundImage = New Bitmap(VersionFlag + "AppBackSmallEmpty.jpg")
-            .PictureBox1.Image = New Bitmap(VersionFlag + "BannerWordPV.jpg")
+            .BackgroundImage = New Bitmap(VersionPath + "AppBackSmallEmpty.jpg")
+            .PictureBox1.Image = New Bitmap(VersionPath + "BannerWordPV.jpg")
 
             Select Case VerCharStr
                 Case "T"
